@@ -8,7 +8,7 @@ Namespace My
         End Sub
 
         Private Sub MyApplication_Startup(ByVal sender As System.Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
-
+            Global.SlideLauncherTouch.Module_Start.SettingLoad()
         End Sub
     End Class
 End Namespace
