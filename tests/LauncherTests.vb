@@ -41,7 +41,8 @@ Public Class LauncherTests
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(dir)
         Dim script As String = IO.Path.Combine(dir, "job.sh")
-        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "touch '" & dir & "/ran'" & vbLf)
+        Dim ran As String = IO.Path.Combine(dir, "ran")
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "touch '" & ran & "'" & vbLf)
         Process.Start("chmod", "+x " & script).WaitForExit()
         CmdRec = {"Job," & script & ",,,0"}
         Using form As New MainForm
@@ -49,11 +50,11 @@ Public Class LauncherTests
             CType(Entries(form)(0), Button).PerformClick()
         End Using
         Dim waited As Integer = 0
-        While Not IO.File.Exists(IO.Path.Combine(dir, "ran")) AndAlso waited < 100
+        While Not IO.File.Exists(ran) AndAlso waited < 100
             Threading.Thread.Sleep(100)
             waited += 1
         End While
-        Assert.True(IO.File.Exists(IO.Path.Combine(dir, "ran")))
+        Assert.True(IO.File.Exists(ran))
     End Sub
 
     <Fact>
